@@ -41,7 +41,7 @@ Partial Public Class LinkOtherSystem_LinkToCondition
 				End If
 
 			Catch ex As Exception
-
+				dvErrorMsg.InnerHtml = Server.HtmlEncode(ex.Message)
 			End Try
 
 		End If

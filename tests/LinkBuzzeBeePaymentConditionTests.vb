@@ -28,6 +28,17 @@ Public Class LinkBuzzeBeePaymentConditionTests
 		Assert.Contains(Row("9901", "Cash", "", "-", "-", "No", "No"), html)
 		Assert.Contains(Row("9902", "Card", "BZ", "8", "12", "Yes", "Yes"), html)
 		Assert.Contains(Row("9903", "&lt;b&gt;Gift&lt;/b&gt;", "", "-", "-", "No", "No"), html)
+
+		' A data error shows in the error area and not as an empty list.
+		Using objCnn = New POSMySQL.POSControl.CDBUtil().EstablishConnection()
+			Try
+				Call New MySql.Data.MySqlClient.MySqlCommand("RENAME TABLE paytype TO paytype_moved", objCnn).ExecuteNonQuery()
+				html = New System.Net.WebClient().DownloadString("http://127.0.0.1:8080/LinkBuzzeBeePaymentCondition.aspx")
+			Finally
+				Call New MySql.Data.MySqlClient.MySqlCommand("RENAME TABLE paytype_moved TO paytype", objCnn).ExecuteNonQuery()
+			End Try
+		End Using
+		Assert.Matches("<div id=""dvErrorMsg"">[^<]*paytype[^<]*</div>", html)
 	End Sub
 
 	<Fact>
