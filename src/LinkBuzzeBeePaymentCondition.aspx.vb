@@ -26,7 +26,7 @@ Partial Public Class LinkOtherSystem_LinkToCondition
 
 				' Loads dtLangData, which SetTextInLabel and the Edit links read, so it has to run
 				' before them.
-				SetLangaugeDataTable()
+				SetLanguageDataTable()
 
 				If Not Page.IsPostBack Then
 
@@ -55,7 +55,7 @@ Partial Public Class LinkOtherSystem_LinkToCondition
 		objCnn.Close()
 	End Sub
 
-	Private Sub SetLangaugeDataTable()
+	Private Sub SetLanguageDataTable()
 		Dim rootPath As String = Request.PhysicalApplicationPath
 		Dim LangXMLFileName As String = "Language09.xml"
 		Dim TranslationID As Integer = 9011
